@@ -1,0 +1,516 @@
+Imports System.IO
+Public Class Form5by2
+    ''' <summary>
+    ''' Shared by all instances of this form, so the count survives switching between forms.
+    ''' </summary>
+    Public Shared itemCount As Integer = 0
+
+    ''' <summary>
+    ''' Set in Load to the most recently loaded instance of this form.
+    ''' </summary>
+    Private Shared _form3Instance As Form5by2
+    Public Shared Property Form3Instance() As Form5by2
+        Get
+            Return _form3Instance
+        End Get
+        Set(ByVal value As Form5by2)
+            _form3Instance = value
+        End Set
+    End Property
+
+    Public startDateValue As DateTime
+
+    Public endDateValue As DateTime
+
+    ''' <summary>
+    ''' Holds the start date as a yyyyMMdd integer for comparing with file names.
+    ''' </summary>
+    Public startDateNum As Integer
+
+    Public endDateNum As Integer
+
+    Public Property pathText As String
+        Get
+            Return path
+        End Get
+        Set(ByVal value As String)
+            path = value
+        End Set
+    End Property
+    Public path As String
+
+    ''' <summary>
+    ''' 1 when the list holds at least one file, 0 otherwise.
+    ''' </summary>
+    Private to3by2 As Integer = 0
+
+    ''' <summary>
+    ''' Exposes the Integer count as text. Setting a non-numeric string throws InvalidCastException.
+    ''' </summary>
+    Public Property itemCountMove As String
+        Get
+            Return itemCount
+        End Get
+        Set(ByVal value As String)
+            itemCount = value
+        End Set
+    End Property
+
+    Public Property SelectedFilesMove As String
+        Get
+            Return SelectedFiles(1000)
+        End Get
+        Set(ByVal value As String)
+            SelectedFiles(1000) = value
+        End Set
+    End Property
+
+    Public Property to3by2Move As Integer
+        Get
+            Return to3by2
+        End Get
+        Set(ByVal value As Integer)
+            to3by2 = value
+        End Set
+    End Property
+
+    Public Property TextBoxMain1TextMove As String
+        Get
+            Return TextBoxMain1.Text
+        End Get
+        Set(ByVal value As String)
+            TextBoxMain1.Text = value
+        End Set
+    End Property
+    Public Property TextBoxMain2TextMove As String
+        Get
+            Return TextBoxMain2.Text
+        End Get
+        Set(ByVal value As String)
+            TextBoxMain2.Text = value
+        End Set
+    End Property
+    Public Property TextBoxMain3TextMove As String
+        Get
+            Return TextBoxMain3.Text
+        End Get
+        Set(ByVal value As String)
+            TextBoxMain3.Text = value
+        End Set
+    End Property
+    Public Property TextBoxMain4TextMove As String
+        Get
+            Return TextBoxMain4.Text
+        End Get
+        Set(ByVal value As String)
+            TextBoxMain4.Text = value
+        End Set
+    End Property
+    Public Property TextBoxMain5TextMove As String
+        Get
+            Return TextBoxMain5.Text
+        End Get
+        Set(ByVal value As String)
+            TextBoxMain5.Text = value
+        End Set
+    End Property
+    Public Property TextBoxMain6TextMove As String
+        Get
+            Return TextBoxMain6.Text
+        End Get
+        Set(ByVal value As String)
+            TextBoxMain6.Text = value
+        End Set
+    End Property
+    Public Property TextBoxMain7TextMove As String
+        Get
+            Return TextBoxMain7.Text
+        End Get
+        Set(ByVal value As String)
+            TextBoxMain7.Text = value
+        End Set
+    End Property
+    Public Property TextBoxMain8TextMove As String
+        Get
+            Return TextBoxMain8.Text
+        End Get
+        Set(ByVal value As String)
+            TextBoxMain8.Text = value
+        End Set
+    End Property
+    Public Property TextBoxMain9TextMove As String
+        Get
+            Return TextBoxMain9.Text
+        End Get
+        Set(ByVal value As String)
+            TextBoxMain9.Text = value
+        End Set
+    End Property
+    Public Property TextBoxMain10TextMove As String
+        Get
+            Return TextBoxMain10.Text
+        End Get
+        Set(ByVal value As String)
+            TextBoxMain10.Text = value
+        End Set
+    End Property
+
+    Public Property PictureBoxMain1ImageLocationMove As String
+        Get
+            Return PictureBoxMain1.ImageLocation
+        End Get
+        Set(ByVal value As String)
+            PictureBoxMain1.ImageLocation = value
+        End Set
+    End Property
+    Public Property PictureBoxMain2ImageLocationMove As String
+        Get
+            Return PictureBoxMain2.ImageLocation
+        End Get
+        Set(ByVal value As String)
+            PictureBoxMain2.ImageLocation = value
+        End Set
+    End Property
+    Public Property PictureBoxMain3ImageLocationMove As String
+        Get
+            Return PictureBoxMain3.ImageLocation
+        End Get
+        Set(ByVal value As String)
+            PictureBoxMain3.ImageLocation = value
+        End Set
+    End Property
+    Public Property PictureBoxMain4ImageLocationMove As String
+        Get
+            Return PictureBoxMain4.ImageLocation
+        End Get
+        Set(ByVal value As String)
+            PictureBoxMain4.ImageLocation = value
+        End Set
+    End Property
+    Public Property PictureBoxMain5ImageLocationMove As String
+        Get
+            Return PictureBoxMain5.ImageLocation
+        End Get
+        Set(ByVal value As String)
+            PictureBoxMain5.ImageLocation = value
+        End Set
+    End Property
+    Public Property PictureBoxMain6ImageLocationMove As String
+        Get
+            Return PictureBoxMain6.ImageLocation
+        End Get
+        Set(ByVal value As String)
+            PictureBoxMain6.ImageLocation = value
+        End Set
+    End Property
+    Public Property PictureBoxMain7ImageLocationMove As String
+        Get
+            Return PictureBoxMain7.ImageLocation
+        End Get
+        Set(ByVal value As String)
+            PictureBoxMain7.ImageLocation = value
+        End Set
+    End Property
+    Public Property PictureBoxMain8ImageLocationMove As String
+        Get
+            Return PictureBoxMain8.ImageLocation
+        End Get
+        Set(ByVal value As String)
+            PictureBoxMain8.ImageLocation = value
+        End Set
+    End Property
+    Public Property PictureBoxMain9ImageLocationMove As String
+        Get
+            Return PictureBoxMain9.ImageLocation
+        End Get
+        Set(ByVal value As String)
+            PictureBoxMain9.ImageLocation = value
+        End Set
+    End Property
+    Public Property PictureBoxMain10ImageLocationMove As String
+        Get
+            Return PictureBoxMain10.ImageLocation
+        End Get
+        Set(ByVal value As String)
+            PictureBoxMain10.ImageLocation = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Files is replaced by the folder listing, and SelectedFiles is resized to the number of
+    ''' matches.
+    ''' </summary>
+    Public Files(1000) As String
+    Public SelectedFiles(1000) As String
+
+    Private startDateString As String
+    Private endDateString As String
+
+    ''' <summary>
+    ''' Restores the selection carried over from Form3by2 when its flag is above 0. Otherwise it
+    ''' starts with a range from yesterday to today.
+    ''' </summary>
+    Private Sub Form5by3_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+
+        Form3Instance = Me
+
+        Dim to5by2 As Integer = 1
+        ' Any exception while reading the other form's flag is treated as 0, so the default date
+        ' range applies.
+        Try
+            to5by2 = Form3by2.Form1Instance.to5by2Move
+        Catch ex As Exception
+            to5by2 = 0
+        End Try
+
+        If to5by2 = 0 Then
+            DateTimePickerStart.Value = Date.Today.AddDays(-1)
+            DateTimePickerEnd.Value = Date.Today
+        ElseIf Form3by2.Form1Instance.to5by2Move > 0 Then
+            If Form3Instance.startDateValue < Date.Today.AddYears(-100) Then
+                DateTimePickerStart.Value = Date.Today.AddDays(-1)
+            Else
+                DateTimePickerStart.Value = Form3by2.Form1Instance.startDateValue
+            End If
+
+            ' A DateTime never assigned holds 0001-01-01, which is below the DateTimePicker
+            ' minimum and would throw on assignment. Anything older than 100 years counts as
+            ' unset.
+            If Form3by2.Form1Instance.endDateValue < Date.Today.AddYears(-100) Then
+                DateTimePickerEnd.Value = Date.Today
+            Else
+                DateTimePickerEnd.Value = Form3by2.Form1Instance.endDateValue
+            End If
+
+            TextBoxPath.Text = Form3by2.Form1Instance.pathText
+            ' Binds the list directly to the other form's array, so the list shows that array's
+            ' elements.
+            ListBoxFile.DataSource = Form3by2.Form1Instance.SelectedFiles
+
+            path = Form3by2.Form1Instance.pathText
+            TextBoxCount.Text = "選択画像数：" + Form3by2.Form1Instance.itemCountMove
+
+            TextBoxMain1.Text = Form3by2.Form1Instance.TextBoxMain1TextMove
+            TextBoxMain2.Text = Form3by2.Form1Instance.TextBoxMain2TextMove
+            TextBoxMain3.Text = Form3by2.Form1Instance.TextBoxMain3TextMove
+            TextBoxMain4.Text = Form3by2.Form1Instance.TextBoxMain4TextMove
+            TextBoxMain5.Text = Form3by2.Form1Instance.TextBoxMain5TextMove
+            TextBoxMain6.Text = Form3by2.Form1Instance.TextBoxMain6TextMove
+            TextBoxMain7.Text = Form3by2.Form1Instance.TextBoxMain7TextMove
+            TextBoxMain8.Text = Form3by2.Form1Instance.TextBoxMain8TextMove
+            TextBoxMain9.Text = Form3by2.Form1Instance.TextBoxMain9TextMove
+            TextBoxMain10.Text = Form3by2.Form1Instance.TextBoxMain10TextMove
+
+            PictureBoxMain1.ImageLocation = Form3by2.Form1Instance.PictureBoxMain1ImageLocationMove
+            PictureBoxMain2.ImageLocation = Form3by2.Form1Instance.PictureBoxMain2ImageLocationMove
+            PictureBoxMain3.ImageLocation = Form3by2.Form1Instance.PictureBoxMain3ImageLocationMove
+            PictureBoxMain4.ImageLocation = Form3by2.Form1Instance.PictureBoxMain4ImageLocationMove
+            PictureBoxMain5.ImageLocation = Form3by2.Form1Instance.PictureBoxMain5ImageLocationMove
+            PictureBoxMain6.ImageLocation = Form3by2.Form1Instance.PictureBoxMain6ImageLocationMove
+            PictureBoxMain7.ImageLocation = Form3by2.Form1Instance.PictureBoxMain7ImageLocationMove
+            PictureBoxMain8.ImageLocation = Form3by2.Form1Instance.PictureBoxMain8ImageLocationMove
+            PictureBoxMain9.ImageLocation = Form3by2.Form1Instance.PictureBoxMain9ImageLocationMove
+            PictureBoxMain10.ImageLocation = Form3by2.Form1Instance.PictureBoxMain10ImageLocationMove
+        Else
+            DateTimePickerStart.Value = Date.Today.AddDays(-1)
+            DateTimePickerEnd.Value = Date.Today
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Exits the whole application, because switching layouts hides forms instead of closing them.
+    ''' </summary>
+    Private Sub ExitButton_Click(sender As Object, e As EventArgs) Handles ExitButton.Click
+        Application.Exit()
+    End Sub
+
+    Private Sub ButtonShow_Click(sender As Object, e As EventArgs) Handles ButtonShow.Click
+        '' ダイアログを表示する
+        If (FolderBrowserDialogImage.ShowDialog() = DialogResult.OK) Then
+            path = FolderBrowserDialogImage.SelectedPath
+            TextBoxPath.Text = path
+            Form3Instance.pathText = path
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' to3by2 is 1 only when the list holds files, telling the next form whether there is a
+    ''' selection to carry over.
+    ''' </summary>
+    Private Sub Button3by2_Click(sender As Object, e As EventArgs) Handles Button3by2.Click
+        itemCount = ListBoxFile.Items.Count
+        If itemCount = 0 Then
+            to3by2 = 0
+        Else
+            to3by2 = 1
+        End If
+
+        Dim nextForm As New Form3by2
+        nextForm.Show()
+
+        ' Gives the new form this window's position and size so the layout switch appears in
+        ' place.
+        Call nextForm.SetBounds(Me.Left, Me.Top, Me.Width, Me.Height)
+        ' This form is hidden, not closed, so its fields stay readable after the switch.
+        Me.Hide()
+    End Sub
+
+    ''' <summary>
+    ''' Clears all ten cells first, so an empty or failed search never leaves images from the
+    ''' previous range on screen.
+    ''' </summary>
+    Private Sub ButtonDuration_Click(sender As Object, e As EventArgs) Handles ButtonDuration.Click
+        Dim count As Integer
+        PictureBoxMain1.ImageLocation = ""
+        PictureBoxMain2.ImageLocation = ""
+        PictureBoxMain3.ImageLocation = ""
+        PictureBoxMain4.ImageLocation = ""
+        PictureBoxMain5.ImageLocation = ""
+        PictureBoxMain6.ImageLocation = ""
+        PictureBoxMain7.ImageLocation = ""
+        PictureBoxMain8.ImageLocation = ""
+        PictureBoxMain9.ImageLocation = ""
+        PictureBoxMain10.ImageLocation = ""
+        TextBoxMain1.Text = ""
+        TextBoxMain2.Text = ""
+        TextBoxMain3.Text = ""
+        TextBoxMain4.Text = ""
+        TextBoxMain5.Text = ""
+        TextBoxMain6.Text = ""
+        TextBoxMain7.Text = ""
+        TextBoxMain8.Text = ""
+        TextBoxMain9.Text = ""
+        TextBoxMain10.Text = ""
+        startDateValue = DateTimePickerStart.Value
+        endDateValue = DateTimePickerEnd.Value
+        startDateString = startDateValue.ToString("yyyyMMdd")
+        endDateString = endDateValue.ToString("yyyyMMdd")
+        ' yyyyMMdd gives an eight-digit number whose numeric order matches calendar order. This
+        ' lets file dates be compared as integers.
+        startDateNum = Convert.ToInt32(startDateString)
+        endDateNum = Convert.ToInt32(endDateString)
+
+        ' The start date must be strictly earlier than the end date, so a single-day range is
+        ' rejected.
+        If startDateNum >= endDateNum Then
+            ListBoxFile.DataSource = Nothing
+            TextBoxCount.Text = "選択画像数：0"
+            MessageBox.Show("開始日は終了日より前の日付を選んでください。", "入力エラー")
+            Return
+        End If
+
+        Dim sourceFiles(1000) As String
+        Dim i As Integer
+
+        ReDim Files(1000)
+        Try
+            Files = Directory.GetFiles(path, "*.jpg")
+        Catch ex As Exception
+            MessageBox.Show("先にフォルダを指定してください", "入力エラー")
+            Return
+        End Try
+
+        itemCount = Files.Count
+        If itemCount = 0 Then
+            MessageBox.Show("指定フォルダに画像ファイルがありません", "入力エラー")
+            Return
+        End If
+        ' sourceFiles has slots 0 to 1000, so at most 1000 names fit without overflow.
+        If itemCount > 1000 Then
+            MessageBox.Show("画像ファイル数が1000枚を超えています", "入力エラー")
+            Return
+        End If
+
+        For i = 0 To itemCount - 1
+            sourceFiles(i) = Files(i)
+            ' Strips the folder and its separator to leave the bare file name. For a folder
+            ' "C:\pics" (7 characters), 8 characters are removed.
+            sourceFiles(i) = sourceFiles(i).Remove(0, path.Length + 1)
+
+        Next
+
+        Dim sourceFileC As String
+        Dim sourceFileDt As Integer
+
+        count = 0
+
+        For i = 0 To itemCount - 1
+            ' The first eight characters of the file name must be a yyyyMMdd date. A name too
+            ' short for this throws ArgumentOutOfRangeException, and non-digit characters make
+            ' Convert.ToInt32 throw FormatException. Neither is caught here.
+            sourceFileC = sourceFiles(i).Remove(8)
+            sourceFileDt = Convert.ToInt32(sourceFileC)
+
+            ' Both ends of the range are inclusive.
+            If sourceFileDt >= startDateNum And sourceFileDt <= endDateNum Then
+                ' Grows the array by one slot per match and keeps the earlier entries.
+                ReDim Preserve SelectedFiles(count)
+                SelectedFiles(count) = Files(i)
+
+                ' Only the first ten matches, in file order, go into the grid. All matches still
+                ' go into the list.
+                If count < 10 Then
+                    Select Case count
+                        Case 0
+                            TextBoxMain1.Text = sourceFiles(i).ToString
+                            PictureBoxMain1.ImageLocation = Files(i)
+
+                        Case 1
+                            TextBoxMain2.Text = sourceFiles(i).ToString
+                            PictureBoxMain2.ImageLocation = Files(i)
+
+                        Case 2
+                            TextBoxMain3.Text = sourceFiles(i).ToString
+                            PictureBoxMain3.ImageLocation = Files(i)
+
+                        Case 3
+                            TextBoxMain4.Text = sourceFiles(i).ToString
+                            PictureBoxMain4.ImageLocation = Files(i)
+
+                        Case 4
+                            TextBoxMain5.Text = sourceFiles(i).ToString
+                            PictureBoxMain5.ImageLocation = Files(i)
+
+                        Case 5
+                            TextBoxMain6.Text = sourceFiles(i).ToString
+                            PictureBoxMain6.ImageLocation = Files(i)
+
+                        Case 6
+                            TextBoxMain7.Text = sourceFiles(i).ToString
+                            PictureBoxMain7.ImageLocation = Files(i)
+
+                        Case 7
+                            TextBoxMain8.Text = sourceFiles(i).ToString
+                            PictureBoxMain8.ImageLocation = Files(i)
+
+                        Case 8
+                            TextBoxMain9.Text = sourceFiles(i).ToString
+                            PictureBoxMain9.ImageLocation = Files(i)
+
+                        Case 9
+                            TextBoxMain10.Text = sourceFiles(i).ToString
+                            PictureBoxMain10.ImageLocation = Files(i)
+                    End Select
+
+                End If
+                count = count + 1
+            ElseIf sourceFileDt > endDateNum Then
+                Exit For
+            End If
+        Next
+        ' Trims the slot count to the number of matches. With no matches this is ReDim to -1,
+        ' which leaves an empty array, so the list box shows nothing.
+        ReDim Preserve SelectedFiles(count - 1)
+        ListBoxFile.DataSource = SelectedFiles
+        ' From here itemCount is the number of matched files, no longer the folder total.
+        itemCount = ListBoxFile.Items.Count
+        If itemCount = 0 Then
+            to3by2 = 0
+            MessageBox.Show("指定期間内の画像ファイルがありません", "入力エラー")
+        Else
+            to3by2 = 1
+            TextBoxCount.Text = "選択画像数：" & itemCount.ToString()
+        End If
+    End Sub
+End Class
