@@ -267,7 +267,7 @@ Public Class Form5by2
             DateTimePickerStart.Value = Date.Today.AddDays(-1)
             DateTimePickerEnd.Value = Date.Today
         ElseIf Form3by2.Form1Instance.to5by2Move > 0 Then
-            If Form3Instance.startDateValue < Date.Today.AddYears(-100) Then
+            If Form3by2.Form1Instance.startDateValue < Date.Today.AddYears(-100) Then
                 DateTimePickerStart.Value = Date.Today.AddDays(-1)
             Else
                 DateTimePickerStart.Value = Form3by2.Form1Instance.startDateValue
@@ -286,6 +286,10 @@ Public Class Form5by2
             ' Binds the list directly to the other form's array, so the list shows that array's
             ' elements.
             ListBoxFile.DataSource = Form3by2.Form1Instance.SelectedFiles
+            ' Kept in this form's own fields as well, because Form3by2 reads them at the next switch.
+            SelectedFiles = Form3by2.Form1Instance.SelectedFiles
+            startDateValue = Form3by2.Form1Instance.startDateValue
+            endDateValue = Form3by2.Form1Instance.endDateValue
 
             path = Form3by2.Form1Instance.pathText
             TextBoxCount.Text = "選択画像数：" + Form3by2.Form1Instance.itemCountMove
@@ -410,6 +414,7 @@ Public Class Form5by2
             MessageBox.Show("先にフォルダを指定してください", "入力エラー")
             Return
         End Try
+        Array.Sort(Files)
 
         itemCount = Files.Count
         If itemCount = 0 Then
@@ -448,7 +453,7 @@ Public Class Form5by2
                 ReDim Preserve SelectedFiles(count)
                 SelectedFiles(count) = Files(i)
 
-                ' Only the first ten matches, in file order, go into the grid. All matches still
+                ' Only the first ten matches, in name order, go into the grid. All matches still
                 ' go into the list.
                 If count < 10 Then
                     Select Case count
