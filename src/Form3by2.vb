@@ -304,8 +304,8 @@ Public Class Form3by2
     End Sub
 
     ''' <summary>
-    ''' Clears all ten cells first, so an empty or failed search never leaves images from the
-    ''' previous range on screen.
+    ''' Clears all ten cells and the list first, so an empty or failed search never leaves images
+    ''' from the previous range on screen, nor carries its list to the other layout.
     ''' </summary>
     Private Sub ButtonDuration_Click(sender As Object, e As EventArgs) Handles ButtonDuration.Click
         Dim count As Integer
@@ -329,6 +329,8 @@ Public Class Form3by2
         TextBoxMain8TextMove = ""
         TextBoxMain9TextMove = ""
         TextBoxMain10TextMove = ""
+        ListBoxFile.DataSource = Nothing
+        TextBoxCount.Text = "選択画像数：0"
         startDateValue = DateTimePickerStart.Value
         endDateValue = DateTimePickerEnd.Value
         startDateString = startDateValue.ToString("yyyyMMdd")
@@ -375,7 +377,7 @@ Public Class Form3by2
         For i = 0 To itemCount - 1
             sourceFiles(i) = Files(i)
             ' Strips the folder and its separator to leave the bare file name.
-            sourceFiles(i) = sourceFiles(i).Remove(0, path.Length + 1)
+            sourceFiles(i) = System.IO.Path.GetFileName(sourceFiles(i))
 
         Next
 
@@ -385,9 +387,14 @@ Public Class Form3by2
         count = 0
 
         For i = 0 To itemCount - 1
-            ' The first eight characters of the file name must be a yyyyMMdd date.
-            sourceFileC = sourceFiles(i).Remove(8)
-            sourceFileDt = Convert.ToInt32(sourceFileC)
+            ' The first eight characters of the file name must be a yyyyMMdd date. A name too
+            ' short for this, or with non-digit characters there, is skipped.
+            Try
+                sourceFileC = sourceFiles(i).Remove(8)
+                sourceFileDt = Convert.ToInt32(sourceFileC)
+            Catch ex As Exception
+                Continue For
+            End Try
 
             ' Both ends of the range are inclusive.
             If sourceFileDt >= startDateNum And sourceFileDt <= endDateNum Then

@@ -361,8 +361,8 @@ Public Class Form5by2
     End Sub
 
     ''' <summary>
-    ''' Clears all ten cells first, so an empty or failed search never leaves images from the
-    ''' previous range on screen.
+    ''' Clears all ten cells and the list first, so an empty or failed search never leaves images
+    ''' from the previous range on screen, nor carries its list to the other layout.
     ''' </summary>
     Private Sub ButtonDuration_Click(sender As Object, e As EventArgs) Handles ButtonDuration.Click
         Dim count As Integer
@@ -386,6 +386,8 @@ Public Class Form5by2
         TextBoxMain8.Text = ""
         TextBoxMain9.Text = ""
         TextBoxMain10.Text = ""
+        ListBoxFile.DataSource = Nothing
+        TextBoxCount.Text = "選択画像数：0"
         startDateValue = DateTimePickerStart.Value
         endDateValue = DateTimePickerEnd.Value
         startDateString = startDateValue.ToString("yyyyMMdd")
@@ -429,9 +431,8 @@ Public Class Form5by2
 
         For i = 0 To itemCount - 1
             sourceFiles(i) = Files(i)
-            ' Strips the folder and its separator to leave the bare file name. For a folder
-            ' "C:\pics" (7 characters), 8 characters are removed.
-            sourceFiles(i) = sourceFiles(i).Remove(0, path.Length + 1)
+            ' Strips the folder and its separator to leave the bare file name.
+            sourceFiles(i) = System.IO.Path.GetFileName(sourceFiles(i))
 
         Next
 
@@ -442,10 +443,13 @@ Public Class Form5by2
 
         For i = 0 To itemCount - 1
             ' The first eight characters of the file name must be a yyyyMMdd date. A name too
-            ' short for this throws ArgumentOutOfRangeException, and non-digit characters make
-            ' Convert.ToInt32 throw FormatException. Neither is caught here.
-            sourceFileC = sourceFiles(i).Remove(8)
-            sourceFileDt = Convert.ToInt32(sourceFileC)
+            ' short for this, or with non-digit characters there, is skipped.
+            Try
+                sourceFileC = sourceFiles(i).Remove(8)
+                sourceFileDt = Convert.ToInt32(sourceFileC)
+            Catch ex As Exception
+                Continue For
+            End Try
 
             ' Both ends of the range are inclusive.
             If sourceFileDt >= startDateNum And sourceFileDt <= endDateNum Then

@@ -23,8 +23,9 @@ Public Class FormTests
         Form5by2.Form3Instance = Nothing
         Form3by2.Form1Instance = Nothing
         Directory.CreateDirectory(folder)
-        ' Written out of name order, with one name past the end and one before the start.
-        For Each name In {"20261130_x.jpg"}.Concat(Sorted.Reverse()).Concat({"20261025_z.jpg"})
+        ' Written out of name order, with one name past the end, one before the start and one
+        ' too short for a date.
+        For Each name In {"20261130_x.jpg"}.Concat(Sorted.Reverse()).Concat({"20261025_z.jpg", "1.jpg"})
             Using image As New Bitmap(16, 12)
                 image.Save(Path.Combine(folder, name), ImageFormat.Jpeg)
             End Using
