@@ -250,7 +250,7 @@ Public Class Form5by2
     ''' Restores the selection carried over from Form3by2 when its flag is above 0. Otherwise it
     ''' starts with a range from yesterday to today.
     ''' </summary>
-    Private Sub Form5by3_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Form5by2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Form3Instance = Me
 

@@ -1,7 +1,7 @@
 Public Class FormPicture2
 
     '3by2 Begin
-    Public Property PictureBoxMain1ImageLocationMove() As String
+    Public Property PictureBoxMain2ImageLocationMove() As String
         Get
             Return PictureBoxMain2.ImageLocation
         End Get
@@ -23,7 +23,7 @@ Public Class FormPicture2
 
     End Sub
 
-    Private Sub PictureBox1_Click(sender As System.Object, e As System.EventArgs) Handles PictureBoxMain2.Click
+    Private Sub PictureBoxMain2_Click(sender As System.Object, e As System.EventArgs) Handles PictureBoxMain2.Click
         Me.Close()
     End Sub
 
