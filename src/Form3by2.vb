@@ -8,13 +8,13 @@ Public Class Form3by2
     ''' <summary>
     ''' Set in Load to the most recently loaded instance of this form.
     ''' </summary>
-    Private Shared _form1Instance As Form3by2
-    Public Shared Property Form1Instance() As Form3by2
+    Private Shared _form3by2Instance As Form3by2
+    Public Shared Property Form3by2Instance() As Form3by2
         Get
-            Return _form1Instance
+            Return _form3by2Instance
         End Get
         Set(ByVal value As Form3by2)
-            _form1Instance = value
+            _form3by2Instance = value
         End Set
     End Property
 
@@ -191,13 +191,13 @@ Public Class Form3by2
     ''' </summary>
     Private Sub Form3by2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
-        Form1Instance = Me
+        Form3by2Instance = Me
 
         Dim to3by2 As Integer = 1
         ' Any exception while reading the other form's flag is treated as 0, so the default date
         ' range applies.
         Try
-            to3by2 = Form5by2.Form3Instance.to3by2Move
+            to3by2 = Form5by2.Form5by2Instance.to3by2Move
         Catch ex As Exception
             to3by2 = 0
         End Try
@@ -206,48 +206,48 @@ Public Class Form3by2
             ' A DateTime never assigned holds 0001-01-01, which is below the DateTimePicker
             ' minimum and would throw on assignment. Anything older than 100 years counts as
             ' unset.
-            If Form5by2.Form3Instance.startDateValue < Date.Today.AddYears(-100) Then
+            If Form5by2.Form5by2Instance.startDateValue < Date.Today.AddYears(-100) Then
                 DateTimePickerStart.Value = Date.Today.AddDays(-1)
             Else
-                DateTimePickerStart.Value = Form5by2.Form3Instance.startDateValue
+                DateTimePickerStart.Value = Form5by2.Form5by2Instance.startDateValue
             End If
-            If Form5by2.Form3Instance.endDateValue < Date.Today.AddYears(-100) Then
+            If Form5by2.Form5by2Instance.endDateValue < Date.Today.AddYears(-100) Then
                 DateTimePickerEnd.Value = Date.Today
             Else
-                DateTimePickerEnd.Value = Form5by2.Form3Instance.endDateValue
+                DateTimePickerEnd.Value = Form5by2.Form5by2Instance.endDateValue
             End If
 
             ' Kept in this form's own fields as well, because Form5by2 reads them back.
-            startDateValue = Form5by2.Form3Instance.startDateValue
-            endDateValue = Form5by2.Form3Instance.endDateValue
-            SelectedFiles = Form5by2.Form3Instance.SelectedFiles
-            path = Form5by2.Form3Instance.pathText
+            startDateValue = Form5by2.Form5by2Instance.startDateValue
+            endDateValue = Form5by2.Form5by2Instance.endDateValue
+            SelectedFiles = Form5by2.Form5by2Instance.SelectedFiles
+            path = Form5by2.Form5by2Instance.pathText
 
             TextBoxPath.Text = path
             ListBoxFile.DataSource = SelectedFiles
-            TextBoxCount.Text = "選択画像数：" + Form5by2.Form3Instance.itemCountMove
+            TextBoxCount.Text = "選択画像数：" + Form5by2.Form5by2Instance.itemCountMove
 
-            TextBoxMain1.Text = Form5by2.Form3Instance.TextBoxMain1TextMove
-            TextBoxMain2.Text = Form5by2.Form3Instance.TextBoxMain2TextMove
-            TextBoxMain3.Text = Form5by2.Form3Instance.TextBoxMain3TextMove
-            TextBoxMain4.Text = Form5by2.Form3Instance.TextBoxMain4TextMove
-            TextBoxMain5.Text = Form5by2.Form3Instance.TextBoxMain5TextMove
-            TextBoxMain6.Text = Form5by2.Form3Instance.TextBoxMain6TextMove
-            TextBoxMain7TextMove = Form5by2.Form3Instance.TextBoxMain7TextMove
-            TextBoxMain8TextMove = Form5by2.Form3Instance.TextBoxMain8TextMove
-            TextBoxMain9TextMove = Form5by2.Form3Instance.TextBoxMain9TextMove
-            TextBoxMain10TextMove = Form5by2.Form3Instance.TextBoxMain10TextMove
+            TextBoxMain1.Text = Form5by2.Form5by2Instance.TextBoxMain1TextMove
+            TextBoxMain2.Text = Form5by2.Form5by2Instance.TextBoxMain2TextMove
+            TextBoxMain3.Text = Form5by2.Form5by2Instance.TextBoxMain3TextMove
+            TextBoxMain4.Text = Form5by2.Form5by2Instance.TextBoxMain4TextMove
+            TextBoxMain5.Text = Form5by2.Form5by2Instance.TextBoxMain5TextMove
+            TextBoxMain6.Text = Form5by2.Form5by2Instance.TextBoxMain6TextMove
+            TextBoxMain7TextMove = Form5by2.Form5by2Instance.TextBoxMain7TextMove
+            TextBoxMain8TextMove = Form5by2.Form5by2Instance.TextBoxMain8TextMove
+            TextBoxMain9TextMove = Form5by2.Form5by2Instance.TextBoxMain9TextMove
+            TextBoxMain10TextMove = Form5by2.Form5by2Instance.TextBoxMain10TextMove
 
-            PictureBoxMain1.ImageLocation = Form5by2.Form3Instance.PictureBoxMain1ImageLocationMove
-            PictureBoxMain2.ImageLocation = Form5by2.Form3Instance.PictureBoxMain2ImageLocationMove
-            PictureBoxMain3.ImageLocation = Form5by2.Form3Instance.PictureBoxMain3ImageLocationMove
-            PictureBoxMain4.ImageLocation = Form5by2.Form3Instance.PictureBoxMain4ImageLocationMove
-            PictureBoxMain5.ImageLocation = Form5by2.Form3Instance.PictureBoxMain5ImageLocationMove
-            PictureBoxMain6.ImageLocation = Form5by2.Form3Instance.PictureBoxMain6ImageLocationMove
-            PictureBoxMain7ImageLocationMove = Form5by2.Form3Instance.PictureBoxMain7ImageLocationMove
-            PictureBoxMain8ImageLocationMove = Form5by2.Form3Instance.PictureBoxMain8ImageLocationMove
-            PictureBoxMain9ImageLocationMove = Form5by2.Form3Instance.PictureBoxMain9ImageLocationMove
-            PictureBoxMain10ImageLocationMove = Form5by2.Form3Instance.PictureBoxMain10ImageLocationMove
+            PictureBoxMain1.ImageLocation = Form5by2.Form5by2Instance.PictureBoxMain1ImageLocationMove
+            PictureBoxMain2.ImageLocation = Form5by2.Form5by2Instance.PictureBoxMain2ImageLocationMove
+            PictureBoxMain3.ImageLocation = Form5by2.Form5by2Instance.PictureBoxMain3ImageLocationMove
+            PictureBoxMain4.ImageLocation = Form5by2.Form5by2Instance.PictureBoxMain4ImageLocationMove
+            PictureBoxMain5.ImageLocation = Form5by2.Form5by2Instance.PictureBoxMain5ImageLocationMove
+            PictureBoxMain6.ImageLocation = Form5by2.Form5by2Instance.PictureBoxMain6ImageLocationMove
+            PictureBoxMain7ImageLocationMove = Form5by2.Form5by2Instance.PictureBoxMain7ImageLocationMove
+            PictureBoxMain8ImageLocationMove = Form5by2.Form5by2Instance.PictureBoxMain8ImageLocationMove
+            PictureBoxMain9ImageLocationMove = Form5by2.Form5by2Instance.PictureBoxMain9ImageLocationMove
+            PictureBoxMain10ImageLocationMove = Form5by2.Form5by2Instance.PictureBoxMain10ImageLocationMove
         Else
             DateTimePickerStart.Value = Date.Today.AddDays(-1)
             DateTimePickerEnd.Value = Date.Today
@@ -267,7 +267,7 @@ Public Class Form3by2
         If (FolderBrowserDialogImage.ShowDialog() = DialogResult.OK) Then
             path = FolderBrowserDialogImage.SelectedPath
             TextBoxPath.Text = path
-            Form1Instance.pathText = path
+            Form3by2Instance.pathText = path
         End If
     End Sub
 

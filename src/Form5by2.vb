@@ -8,13 +8,13 @@ Public Class Form5by2
     ''' <summary>
     ''' Set in Load to the most recently loaded instance of this form.
     ''' </summary>
-    Private Shared _form3Instance As Form5by2
-    Public Shared Property Form3Instance() As Form5by2
+    Private Shared _form5by2Instance As Form5by2
+    Public Shared Property Form5by2Instance() As Form5by2
         Get
-            Return _form3Instance
+            Return _form5by2Instance
         End Get
         Set(ByVal value As Form5by2)
-            _form3Instance = value
+            _form5by2Instance = value
         End Set
     End Property
 
@@ -252,13 +252,13 @@ Public Class Form5by2
     ''' </summary>
     Private Sub Form5by2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
-        Form3Instance = Me
+        Form5by2Instance = Me
 
         Dim to5by2 As Integer = 1
         ' Any exception while reading the other form's flag is treated as 0, so the default date
         ' range applies.
         Try
-            to5by2 = Form3by2.Form1Instance.to5by2Move
+            to5by2 = Form3by2.Form3by2Instance.to5by2Move
         Catch ex As Exception
             to5by2 = 0
         End Try
@@ -266,55 +266,55 @@ Public Class Form5by2
         If to5by2 = 0 Then
             DateTimePickerStart.Value = Date.Today.AddDays(-1)
             DateTimePickerEnd.Value = Date.Today
-        ElseIf Form3by2.Form1Instance.to5by2Move > 0 Then
-            If Form3by2.Form1Instance.startDateValue < Date.Today.AddYears(-100) Then
+        ElseIf Form3by2.Form3by2Instance.to5by2Move > 0 Then
+            If Form3by2.Form3by2Instance.startDateValue < Date.Today.AddYears(-100) Then
                 DateTimePickerStart.Value = Date.Today.AddDays(-1)
             Else
-                DateTimePickerStart.Value = Form3by2.Form1Instance.startDateValue
+                DateTimePickerStart.Value = Form3by2.Form3by2Instance.startDateValue
             End If
 
             ' A DateTime never assigned holds 0001-01-01, which is below the DateTimePicker
             ' minimum and would throw on assignment. Anything older than 100 years counts as
             ' unset.
-            If Form3by2.Form1Instance.endDateValue < Date.Today.AddYears(-100) Then
+            If Form3by2.Form3by2Instance.endDateValue < Date.Today.AddYears(-100) Then
                 DateTimePickerEnd.Value = Date.Today
             Else
-                DateTimePickerEnd.Value = Form3by2.Form1Instance.endDateValue
+                DateTimePickerEnd.Value = Form3by2.Form3by2Instance.endDateValue
             End If
 
-            TextBoxPath.Text = Form3by2.Form1Instance.pathText
+            TextBoxPath.Text = Form3by2.Form3by2Instance.pathText
             ' Binds the list directly to the other form's array, so the list shows that array's
             ' elements.
-            ListBoxFile.DataSource = Form3by2.Form1Instance.SelectedFiles
+            ListBoxFile.DataSource = Form3by2.Form3by2Instance.SelectedFiles
             ' Kept in this form's own fields as well, because Form3by2 reads them at the next switch.
-            SelectedFiles = Form3by2.Form1Instance.SelectedFiles
-            startDateValue = Form3by2.Form1Instance.startDateValue
-            endDateValue = Form3by2.Form1Instance.endDateValue
+            SelectedFiles = Form3by2.Form3by2Instance.SelectedFiles
+            startDateValue = Form3by2.Form3by2Instance.startDateValue
+            endDateValue = Form3by2.Form3by2Instance.endDateValue
 
-            path = Form3by2.Form1Instance.pathText
-            TextBoxCount.Text = "選択画像数：" + Form3by2.Form1Instance.itemCountMove
+            path = Form3by2.Form3by2Instance.pathText
+            TextBoxCount.Text = "選択画像数：" + Form3by2.Form3by2Instance.itemCountMove
 
-            TextBoxMain1.Text = Form3by2.Form1Instance.TextBoxMain1TextMove
-            TextBoxMain2.Text = Form3by2.Form1Instance.TextBoxMain2TextMove
-            TextBoxMain3.Text = Form3by2.Form1Instance.TextBoxMain3TextMove
-            TextBoxMain4.Text = Form3by2.Form1Instance.TextBoxMain4TextMove
-            TextBoxMain5.Text = Form3by2.Form1Instance.TextBoxMain5TextMove
-            TextBoxMain6.Text = Form3by2.Form1Instance.TextBoxMain6TextMove
-            TextBoxMain7.Text = Form3by2.Form1Instance.TextBoxMain7TextMove
-            TextBoxMain8.Text = Form3by2.Form1Instance.TextBoxMain8TextMove
-            TextBoxMain9.Text = Form3by2.Form1Instance.TextBoxMain9TextMove
-            TextBoxMain10.Text = Form3by2.Form1Instance.TextBoxMain10TextMove
+            TextBoxMain1.Text = Form3by2.Form3by2Instance.TextBoxMain1TextMove
+            TextBoxMain2.Text = Form3by2.Form3by2Instance.TextBoxMain2TextMove
+            TextBoxMain3.Text = Form3by2.Form3by2Instance.TextBoxMain3TextMove
+            TextBoxMain4.Text = Form3by2.Form3by2Instance.TextBoxMain4TextMove
+            TextBoxMain5.Text = Form3by2.Form3by2Instance.TextBoxMain5TextMove
+            TextBoxMain6.Text = Form3by2.Form3by2Instance.TextBoxMain6TextMove
+            TextBoxMain7.Text = Form3by2.Form3by2Instance.TextBoxMain7TextMove
+            TextBoxMain8.Text = Form3by2.Form3by2Instance.TextBoxMain8TextMove
+            TextBoxMain9.Text = Form3by2.Form3by2Instance.TextBoxMain9TextMove
+            TextBoxMain10.Text = Form3by2.Form3by2Instance.TextBoxMain10TextMove
 
-            PictureBoxMain1.ImageLocation = Form3by2.Form1Instance.PictureBoxMain1ImageLocationMove
-            PictureBoxMain2.ImageLocation = Form3by2.Form1Instance.PictureBoxMain2ImageLocationMove
-            PictureBoxMain3.ImageLocation = Form3by2.Form1Instance.PictureBoxMain3ImageLocationMove
-            PictureBoxMain4.ImageLocation = Form3by2.Form1Instance.PictureBoxMain4ImageLocationMove
-            PictureBoxMain5.ImageLocation = Form3by2.Form1Instance.PictureBoxMain5ImageLocationMove
-            PictureBoxMain6.ImageLocation = Form3by2.Form1Instance.PictureBoxMain6ImageLocationMove
-            PictureBoxMain7.ImageLocation = Form3by2.Form1Instance.PictureBoxMain7ImageLocationMove
-            PictureBoxMain8.ImageLocation = Form3by2.Form1Instance.PictureBoxMain8ImageLocationMove
-            PictureBoxMain9.ImageLocation = Form3by2.Form1Instance.PictureBoxMain9ImageLocationMove
-            PictureBoxMain10.ImageLocation = Form3by2.Form1Instance.PictureBoxMain10ImageLocationMove
+            PictureBoxMain1.ImageLocation = Form3by2.Form3by2Instance.PictureBoxMain1ImageLocationMove
+            PictureBoxMain2.ImageLocation = Form3by2.Form3by2Instance.PictureBoxMain2ImageLocationMove
+            PictureBoxMain3.ImageLocation = Form3by2.Form3by2Instance.PictureBoxMain3ImageLocationMove
+            PictureBoxMain4.ImageLocation = Form3by2.Form3by2Instance.PictureBoxMain4ImageLocationMove
+            PictureBoxMain5.ImageLocation = Form3by2.Form3by2Instance.PictureBoxMain5ImageLocationMove
+            PictureBoxMain6.ImageLocation = Form3by2.Form3by2Instance.PictureBoxMain6ImageLocationMove
+            PictureBoxMain7.ImageLocation = Form3by2.Form3by2Instance.PictureBoxMain7ImageLocationMove
+            PictureBoxMain8.ImageLocation = Form3by2.Form3by2Instance.PictureBoxMain8ImageLocationMove
+            PictureBoxMain9.ImageLocation = Form3by2.Form3by2Instance.PictureBoxMain9ImageLocationMove
+            PictureBoxMain10.ImageLocation = Form3by2.Form3by2Instance.PictureBoxMain10ImageLocationMove
         Else
             DateTimePickerStart.Value = Date.Today.AddDays(-1)
             DateTimePickerEnd.Value = Date.Today
@@ -334,7 +334,7 @@ Public Class Form5by2
         If (FolderBrowserDialogImage.ShowDialog() = DialogResult.OK) Then
             path = FolderBrowserDialogImage.SelectedPath
             TextBoxPath.Text = path
-            Form3Instance.pathText = path
+            Form5by2Instance.pathText = path
         End If
     End Sub
 

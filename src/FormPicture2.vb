@@ -16,7 +16,7 @@ Public Class FormPicture2
 
     Private Sub FormPicture2_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' The image always comes from the 3by2 grid, with no move flag checked.
-        PictureBoxMain2.ImageLocation = Form3by2.Form1Instance.PictureBoxMain2ImageLocationMove
+        PictureBoxMain2.ImageLocation = Form3by2.Form3by2Instance.PictureBoxMain2ImageLocationMove
         ' Zoom keeps the aspect ratio. The anchor keeps the image filling the window on resize.
         PictureBoxMain2.SizeMode = PictureBoxSizeMode.Zoom
         PictureBoxMain2.Anchor = AnchorStyles.Right Or AnchorStyles.Left Or AnchorStyles.Top Or AnchorStyles.Bottom

@@ -20,8 +20,8 @@ Public Class FormTests
     Private ReadOnly folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
 
     Public Sub New()
-        Form5by2.Form3Instance = Nothing
-        Form3by2.Form1Instance = Nothing
+        Form5by2.Form5by2Instance = Nothing
+        Form3by2.Form3by2Instance = Nothing
         Directory.CreateDirectory(folder)
         ' Written out of name order, with one name past the end, one before the start and one
         ' too short for a date.
@@ -134,7 +134,7 @@ Public Class FormTests
         CheckSearchErrors(form)
 
         form.Button3by2.PerformClick()
-        CheckSearchErrors(Form3by2.Form1Instance)
+        CheckSearchErrors(Form3by2.Form3by2Instance)
     End Sub
 
     <Fact>
@@ -143,7 +143,7 @@ Public Class FormTests
         Search(form)
         form.SetBounds(40, 30, 900, 700)
         form.Button3by2.PerformClick()
-        Dim grid = Form3by2.Form1Instance
+        Dim grid = Form3by2.Form3by2Instance
 
         Assert.False(form.Visible)
         Assert.Equal(form.Bounds, grid.Bounds)
@@ -158,7 +158,7 @@ Public Class FormTests
     <Fact>
     Public Sub ThreeByTwoSearchFillsSixCellsAndFiveByTwoShowsTen()
         OpenFirstWindow().Button3by2.PerformClick()
-        Dim grid = Form3by2.Form1Instance
+        Dim grid = Form3by2.Form3by2Instance
         Assert.Equal(Date.Today.AddDays(-1), grid.DateTimePickerStart.Value)
 
         Search(grid)
@@ -166,7 +166,7 @@ Public Class FormTests
         Assert.Equal("選択画像数：12", grid.TextBoxCount.Text)
 
         grid.Button5by2.PerformClick()
-        Dim form = Form5by2.Form3Instance
+        Dim form = Form5by2.Form5by2Instance
         Assert.Equal(Sorted.Take(10), Captions(form, 10))
         Assert.Equal(Path.Combine(folder, Sorted(9)), form.PictureBoxMain10.ImageLocation)
     End Sub
@@ -178,8 +178,8 @@ Public Class FormTests
 
         For i = 1 To 2
             form.Button3by2.PerformClick()
-            Form3by2.Form1Instance.Button5by2.PerformClick()
-            form = Form5by2.Form3Instance
+            Form3by2.Form3by2Instance.Button5by2.PerformClick()
+            form = Form5by2.Form5by2Instance
         Next
 
         Assert.Equal(Nov1, form.DateTimePickerStart.Value)
@@ -195,7 +195,7 @@ Public Class FormTests
         Dim form = OpenFirstWindow()
         Search(form)
         form.Button3by2.PerformClick()
-        Dim grid = Form3by2.Form1Instance
+        Dim grid = Form3by2.Form3by2Instance
 
         ClickOn(grid.PictureBoxMain1)
         Dim picture1 = Application.OpenForms.OfType(Of FormPicture1)().Single()
