@@ -375,9 +375,8 @@ Public Class Form3by2
         End If
 
         For i = 0 To itemCount - 1
-            sourceFiles(i) = Files(i)
             ' Strips the folder and its separator to leave the bare file name.
-            sourceFiles(i) = System.IO.Path.GetFileName(sourceFiles(i))
+            sourceFiles(i) = System.IO.Path.GetFileName(Files(i))
 
         Next
 
@@ -407,43 +406,43 @@ Public Class Form3by2
                 If count < 10 Then
                     Select Case count
                         Case 0
-                            TextBoxMain1.Text = sourceFiles(i).ToString
+                            TextBoxMain1.Text = sourceFiles(i)
                             PictureBoxMain1.ImageLocation = Files(i)
 
                         Case 1
-                            TextBoxMain2.Text = sourceFiles(i).ToString
+                            TextBoxMain2.Text = sourceFiles(i)
                             PictureBoxMain2.ImageLocation = Files(i)
 
                         Case 2
-                            TextBoxMain3.Text = sourceFiles(i).ToString
+                            TextBoxMain3.Text = sourceFiles(i)
                             PictureBoxMain3.ImageLocation = Files(i)
 
                         Case 3
-                            TextBoxMain4.Text = sourceFiles(i).ToString
+                            TextBoxMain4.Text = sourceFiles(i)
                             PictureBoxMain4.ImageLocation = Files(i)
 
                         Case 4
-                            TextBoxMain5.Text = sourceFiles(i).ToString
+                            TextBoxMain5.Text = sourceFiles(i)
                             PictureBoxMain5.ImageLocation = Files(i)
 
                         Case 5
-                            TextBoxMain6.Text = sourceFiles(i).ToString
+                            TextBoxMain6.Text = sourceFiles(i)
                             PictureBoxMain6.ImageLocation = Files(i)
 
                         Case 6
-                            TextBoxMain7TextMove = sourceFiles(i).ToString
+                            TextBoxMain7TextMove = sourceFiles(i)
                             PictureBoxMain7ImageLocationMove = Files(i)
 
                         Case 7
-                            TextBoxMain8TextMove = sourceFiles(i).ToString
+                            TextBoxMain8TextMove = sourceFiles(i)
                             PictureBoxMain8ImageLocationMove = Files(i)
 
                         Case 8
-                            TextBoxMain9TextMove = sourceFiles(i).ToString
+                            TextBoxMain9TextMove = sourceFiles(i)
                             PictureBoxMain9ImageLocationMove = Files(i)
 
                         Case 9
-                            TextBoxMain10TextMove = sourceFiles(i).ToString
+                            TextBoxMain10TextMove = sourceFiles(i)
                             PictureBoxMain10ImageLocationMove = Files(i)
                     End Select
 

@@ -430,9 +430,8 @@ Public Class Form5by2
         End If
 
         For i = 0 To itemCount - 1
-            sourceFiles(i) = Files(i)
             ' Strips the folder and its separator to leave the bare file name.
-            sourceFiles(i) = System.IO.Path.GetFileName(sourceFiles(i))
+            sourceFiles(i) = System.IO.Path.GetFileName(Files(i))
 
         Next
 
@@ -462,43 +461,43 @@ Public Class Form5by2
                 If count < 10 Then
                     Select Case count
                         Case 0
-                            TextBoxMain1.Text = sourceFiles(i).ToString
+                            TextBoxMain1.Text = sourceFiles(i)
                             PictureBoxMain1.ImageLocation = Files(i)
 
                         Case 1
-                            TextBoxMain2.Text = sourceFiles(i).ToString
+                            TextBoxMain2.Text = sourceFiles(i)
                             PictureBoxMain2.ImageLocation = Files(i)
 
                         Case 2
-                            TextBoxMain3.Text = sourceFiles(i).ToString
+                            TextBoxMain3.Text = sourceFiles(i)
                             PictureBoxMain3.ImageLocation = Files(i)
 
                         Case 3
-                            TextBoxMain4.Text = sourceFiles(i).ToString
+                            TextBoxMain4.Text = sourceFiles(i)
                             PictureBoxMain4.ImageLocation = Files(i)
 
                         Case 4
-                            TextBoxMain5.Text = sourceFiles(i).ToString
+                            TextBoxMain5.Text = sourceFiles(i)
                             PictureBoxMain5.ImageLocation = Files(i)
 
                         Case 5
-                            TextBoxMain6.Text = sourceFiles(i).ToString
+                            TextBoxMain6.Text = sourceFiles(i)
                             PictureBoxMain6.ImageLocation = Files(i)
 
                         Case 6
-                            TextBoxMain7.Text = sourceFiles(i).ToString
+                            TextBoxMain7.Text = sourceFiles(i)
                             PictureBoxMain7.ImageLocation = Files(i)
 
                         Case 7
-                            TextBoxMain8.Text = sourceFiles(i).ToString
+                            TextBoxMain8.Text = sourceFiles(i)
                             PictureBoxMain8.ImageLocation = Files(i)
 
                         Case 8
-                            TextBoxMain9.Text = sourceFiles(i).ToString
+                            TextBoxMain9.Text = sourceFiles(i)
                             PictureBoxMain9.ImageLocation = Files(i)
 
                         Case 9
-                            TextBoxMain10.Text = sourceFiles(i).ToString
+                            TextBoxMain10.Text = sourceFiles(i)
                             PictureBoxMain10.ImageLocation = Files(i)
                     End Select
 
