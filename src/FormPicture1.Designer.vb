@@ -48,4 +48,3 @@ Partial Class FormPicture1
     End Sub
     Friend WithEvents PictureBoxMain1 As System.Windows.Forms.PictureBox
 End Class
-'Namespace End

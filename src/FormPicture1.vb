@@ -43,4 +43,3 @@ Public Class FormPicture1
     End Sub
 
 End Class
-'Namespace End

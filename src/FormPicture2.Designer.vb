@@ -48,4 +48,3 @@ Partial Class FormPicture2
     End Sub
     Friend WithEvents PictureBoxMain2 As System.Windows.Forms.PictureBox
 End Class
-'Namespace End

@@ -29,4 +29,3 @@ Public Class FormPicture2
 
 
 End Class
-'Namespace End
